@@ -1,0 +1,35 @@
+Public Class frmLog
+
+    Private Sub LoadLog()
+        Dim CTFileexist As Boolean = My.Computer.FileSystem.FileExists("Log\Ciphertext.txt")
+        Dim PTFileExist As Boolean = My.Computer.FileSystem.FileExists("Log\Plaintext.txt")
+        Try
+
+            ' Either file existing triggers both reads; a missing one throws, and both boxes keep
+            ' their old text because neither is assigned until both reads succeed.
+            If CTFileexist = True Or PTFileExist = True Then
+                Dim CTFileexistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Log\plaintext.txt")
+                Dim PTFileExistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Log\ciphertext.txt")
+
+                txtplaintextlog.Text = CTFileexistcontent
+                txtciphertextlog.Text = PTFileExistcontent
+            End If
+        Catch ex As Exception
+            ' Any read failure only shows its message; the form stays open.
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnExit_Click(sender As System.Object, e As System.EventArgs) Handles btnExit.Click
+        frmMain.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub btnRefresh_Click(sender As System.Object, e As System.EventArgs) Handles btnRefresh.Click
+        LoadLog()
+    End Sub
+
+    Private Sub frmLog_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        LoadLog()
+    End Sub
+End Class
