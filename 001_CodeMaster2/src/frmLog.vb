@@ -1,15 +1,15 @@
 Public Class frmLog
 
     Private Sub LoadLog()
-        Dim CTFileexist As Boolean = My.Computer.FileSystem.FileExists("Log\Ciphertext.txt")
-        Dim PTFileExist As Boolean = My.Computer.FileSystem.FileExists("Log\Plaintext.txt")
+        Dim CTFileexist As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath & "\log\ciphertext.txt")
+        Dim PTFileExist As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath & "\log\plaintext.txt")
         Try
 
             ' Either file existing triggers both reads; a missing one throws, and both boxes keep
             ' their old text because neither is assigned until both reads succeed.
             If CTFileexist = True Or PTFileExist = True Then
-                Dim CTFileexistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Log\plaintext.txt")
-                Dim PTFileExistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Log\ciphertext.txt")
+                Dim CTFileexistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\plaintext.txt")
+                Dim PTFileExistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\ciphertext.txt")
 
                 txtplaintextlog.Text = CTFileexistcontent
                 txtciphertextlog.Text = PTFileExistcontent

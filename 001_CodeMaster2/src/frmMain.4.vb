@@ -165,7 +165,7 @@ Partial Public Class frmMain
                 Case "Railfence" : txtPlainText.Text = Transposition(txtCipherText.Text, 2, 2, False, False) : ProgressBar1.Value = 100
                 Case "Straddling Checkerboard" : txtPlainText.Text = DecodeCheckerBoard(txtCipherText.Text, txtKey1.Text) : ProgressBar1.Value = 100
                 Case "Straddling Checkerboard with Double Columnar" : txtPlainText.Text = DecodeCheckAndColumnar(txtCipherText.Text, txtKey1.Text, txtKey2.Text, txtKey3.Text) : ProgressBar1.Value = 100
-                Case "Transposition" : txtPlainText.Text = Transposition(txtCipherText.Text, CInt(txtKey2.Text), CInt(txtKey1.Text), False, False) : ProgressBar1.Value = 100
+                Case "Transposition" : txtPlainText.Text = Transposition(txtCipherText.Text, CInt(txtKey1.Text), CInt(txtKey2.Text), False, False) : ProgressBar1.Value = 100
                 Case "Vigenére" : txtPlainText.Text = DecodeVigenere(txtCipherText.Text, txtKey1.Text) : ProgressBar1.Value = 100
             End Select
             If frmOptions.chkNotify.Checked Then MsgBox("Decryption completed with " + cboAlgorithm.Text)

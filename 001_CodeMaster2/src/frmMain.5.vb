@@ -31,7 +31,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub DESToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        DictionaryAttack.ShowDialog()
+        frmSecurity.ShowDialog()
     End Sub
 
     Private Function AddWatch(ByVal sFolder As String, ByVal sFilter As String, ByVal Filters As NotifyFilters) As Boolean
@@ -94,7 +94,7 @@ Partial Public Class frmMain
 
         'point the filewatcher at the dictionary folder
         'so that new dictionarys are detected.
-        AddWatch(Application.StartupPath & "\dictionarys\", "*.txt", NotifyFilters.Size)
+        AddWatch(Application.StartupPath & "\Dictionarys\", "*.txt", NotifyFilters.Size)
 
 
         Dim FoundPass As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\password.pw")
@@ -105,7 +105,7 @@ Partial Public Class frmMain
 
         Dim FoundBackUp As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\backup.pw")
         If FoundBackUp = True Then
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath + "\password.pw")
+            If FoundPass Then My.Computer.FileSystem.DeleteFile(Application.StartupPath + "\password.pw")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "\backup.pw", "password.pw")
         Else
 
@@ -344,6 +344,25 @@ Partial Public Class frmMain
         s.Close()
         DumpLog(Application.StartupPath + "\Anagram.txt")
         Process.Start(Application.StartupPath + "\Anagram.txt")
+    End Sub
+
+    Public Sub Log(ByVal logMessage As String, ByVal w As TextWriter)
+        w.WriteLine("{0} {1}", DateTime.Now.ToLongDateString(), DateTime.Now.ToLongTimeString())
+        w.WriteLine("Ciphertext: {0}", logMessage)
+        w.WriteLine("Characters: {0}", CountCharacters(logMessage))
+        w.WriteLine("-------------------------------")
+    End Sub
+
+    Public Sub DumpLog(ByVal path As String)
+        Console.WriteLine(File.ReadAllText(path))
+    End Sub
+
+    Private Sub FileWatcherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileWatcherToolStripMenuItem.Click
+        Using folder As New FolderBrowserDialog
+            If folder.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                AddWatch(folder.SelectedPath, "*.*", NotifyFilters.Size Or NotifyFilters.LastWrite Or NotifyFilters.FileName)
+            End If
+        End Using
     End Sub
 
 End Class

@@ -49,6 +49,18 @@ Partial Public Class frmMain
         End While
 
     End Sub
+
+    ' Prints text on the default printer, with the page's left, right, top and bottom margins.
+    Private Sub PrintString(ByVal text As String, ByVal left As Integer, ByVal right As Integer, ByVal top As Integer, ByVal bottom As Integer)
+        objStreamToPrint = New StreamReader(New MemoryStream(Encoding.UTF8.GetBytes(text)))
+        objPrintFont = If(text = txtPlainText.Text, txtPlainText.Font, txtCipherText.Font)
+        Using document As New System.Drawing.Printing.PrintDocument
+            AddHandler document.PrintPage, AddressOf ObjPrintDocument_PrintPage
+            document.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(left, right, top, bottom)
+            document.Print()
+        End Using
+        objStreamToPrint.Close()
+    End Sub
 #End Region
 
     ''' <summary>
@@ -58,7 +70,7 @@ Partial Public Class frmMain
         System.Security.Cryptography.RandomNumberGenerator.Create()
 
     ' Returns a cryptographically random integer from minValue up to, but not including, maxValue.
-    Private Shared Function NextSecureInt(ByVal minValue As Integer, ByVal maxValue As Integer) As Integer
+    Friend Shared Function NextSecureInt(ByVal minValue As Integer, ByVal maxValue As Integer) As Integer
         ' The width is computed in Long because maxValue - minValue can pass Integer.MaxValue. For
         ' example, Integer.MinValue to Integer.MaxValue spans nearly 2^32.
         Dim range As Long = CLng(maxValue) - CLng(minValue)
@@ -334,6 +346,16 @@ Partial Public Class frmMain
         End If
 
         Call PrintString(txtCipherText.Text, 10, 10, 5, 5)
+
+    End Sub
+    Private Sub PlaintextToolStripMenuItem2_Click(ByVal sender As System.Object, _
+                                                  ByVal e As System.EventArgs) _
+                                                  Handles PlaintextToolStripMenuItem2.Click
+        If PrinterPresent() = False Then ' Abort if no printer is available.
+            Exit Sub
+        End If
+
+        Call PrintString(txtPlainText.Text, 10, 10, 5, 5)
 
     End Sub
     Private Sub OfficialWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, _

@@ -24,6 +24,7 @@ Partial Public Class frmMain
     Public encrypt As New KellermanSoftware.NetEncryptionLibrary.Encryption
     Public FileName As String = "*.*"
     Public ShowBool As Boolean
+    Private Property PrinterPresent As Boolean
 #Region "Constructor"
     Public Sub New()
 

@@ -27,7 +27,7 @@ namespace Cryptography
 			ICryptoTransform engine = null;
 			DESCryptoServiceProvider des = new DESCryptoServiceProvider();
 			MD5CryptoServiceProvider md5 = new MD5CryptoServiceProvider();
-			des.Key = md5.ComputeHash(Encoding.ASCII.GetBytes(passkey));
+			des.Key = md5.ComputeHash(Encoding.ASCII.GetBytes(passkey)).Take(8).ToArray();
 			des.Mode = CipherMode.ECB;
 			engine = des.CreateEncryptor();
 			byte[] buffer = Encoding.ASCII.GetBytes(text);
@@ -39,7 +39,7 @@ namespace Cryptography
 			ICryptoTransform engine = null;
 			DESCryptoServiceProvider des = new DESCryptoServiceProvider();
 			MD5CryptoServiceProvider md5 = new MD5CryptoServiceProvider();
-			des.Key = md5.ComputeHash(Encoding.ASCII.GetBytes(passkey));
+			des.Key = md5.ComputeHash(Encoding.ASCII.GetBytes(passkey)).Take(8).ToArray();
 			des.Mode = CipherMode.ECB;
 			engine = des.CreateDecryptor();
 			byte[] buffer = Convert.FromBase64String(text);
