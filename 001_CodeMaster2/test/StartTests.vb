@@ -1,0 +1,29 @@
+Imports Code_Master_2
+Imports KellermanSoftware.NetEncryptionLibrary
+Imports App = Code_Master_2.My.MyProject
+
+Public Class StartTests
+
+    <Fact>
+    Sub MainWindowLoadsAsTheProgramStartsIt()
+        UI.Run(Sub()
+                   Dim main = UI.Start()
+                   Assert.Equal(20, main.cboAlgorithm.Items.Count)
+                   Assert.Equal("AES", main.cboAlgorithm.Text)
+                   Dim dictionaries = Directory.GetFiles(UI.Beside("Dictionarys")).Select(Function(f) Path.GetFileName(f)).ToList()
+                   Assert.Equal(dictionaries, main.cboDictionary.Items.Cast(Of String)().ToList())
+                   Assert.Equal(0, main.cboDictionary.SelectedIndex)
+                   Assert.Equal(New Encryption().InitializationVector, main.txtKey2.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ShowFileTurnsNotificationsOn()
+        UI.Run(Sub()
+                   File.WriteAllText(UI.Beside("show"), "")
+                   UI.Start()
+                   Assert.True(App.Forms.frmOptions.chkNotify.Checked)
+               End Sub)
+    End Sub
+
+End Class
