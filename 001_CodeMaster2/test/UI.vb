@@ -110,7 +110,10 @@ Module UI
                 ElseIf TypeOf dialog Is FolderBrowserDialog Then
                     DirectCast(dialog, FolderBrowserDialog).SelectedPath = path
                 Else
-                    DirectCast(dialog, FileDialog).FileName = path
+                    ' Types the path in the file name box and presses Open or Save.
+                    f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                    f.Controls.OfType(Of Button)().ElementAt(1).PerformClick()
+                    Continue For
                 End If
             Else
                 Continue For
