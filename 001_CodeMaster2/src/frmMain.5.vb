@@ -39,7 +39,9 @@ Partial Public Class frmMain
         If Watcher Is Nothing Then Watcher = New FileSystemWatcher
 
         With Watcher
-            .Path = sFolder
+            ' A watcher that is already running takes no new folder until it is stopped.
+            .EnableRaisingEvents = False
+            .Path = sFolder.Replace("\"c, Path.DirectorySeparatorChar)
             .NotifyFilter = Filters
             .Filter = sFilter
             .EnableRaisingEvents = True

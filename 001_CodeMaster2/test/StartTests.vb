@@ -26,4 +26,18 @@ Public Class StartTests
                End Sub)
     End Sub
 
+    <Fact>
+    Sub NewDictionaryIsDetected()
+        UI.Run(Sub()
+                   UI.Start()
+                   Dim added = UI.Beside(Path.Combine("Dictionarys", "Added.txt"))
+                   Dim shown = UI.Answering(Sub()
+                                                File.WriteAllText(added, "word")
+                                                UI.WaitFor(Function() UI.Shown.Count > 0)
+                                            End Sub)
+                   File.Delete(added)
+                   Assert.Equal({"Please Restart Program New Dictionarys Detected! Program Needs To Restart To Load New Dictionarys!!!"}, shown)
+               End Sub)
+    End Sub
+
 End Class

@@ -41,7 +41,15 @@ Module UI
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    Private ReadOnly started As New List(Of frmMain)
+
     Private Sub Reset()
+        ' A main window's watcher outlives the window: stop it, so that it reports to no later test.
+        For Each main In started.Concat(Application.OpenForms.OfType(Of frmMain)())
+            Dim watcher = main.GetType().GetField("_Watcher", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
+            If watcher IsNot Nothing Then DirectCast(watcher, FileSystemWatcher).Dispose()
+        Next
+        started.Clear()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
@@ -66,6 +74,7 @@ Module UI
     ''' <summary>Starts the main window as the program does.</summary>
     Function Start() As frmMain
         Dim main = App.Forms.frmMain
+        started.Add(main)
         main.Show()
         Return main
     End Function
@@ -76,6 +85,7 @@ Module UI
     ''' </summary>
     Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional path As String = Nothing) As List(Of String)
         Dim shown As New List(Of String)
+        UI.Shown = shown
         Using timer As New System.Windows.Forms.Timer With {.Interval = 20}
             AddHandler timer.Tick, Sub() AnswerDialogs(shown, answer, path)
             timer.Start()
@@ -83,6 +93,9 @@ Module UI
         End Using
         Return shown
     End Function
+
+    ''' <summary>The messages shown so far in the running Answering.</summary>
+    Property Shown As List(Of String)
 
     ''' <summary>Pumps messages until condition holds, for five seconds at most.</summary>
     Function WaitFor(condition As Func(Of Boolean)) As Boolean

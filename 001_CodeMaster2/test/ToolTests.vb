@@ -1,0 +1,63 @@
+Imports System.Diagnostics
+Imports Code_Master_2
+Imports App = Code_Master_2.My.MyProject
+
+''' <summary>Tools: Log, Count Ciphertext Characters, File Watcher; File > Print.</summary>
+Public Class ToolTests
+
+    <Fact>
+    Sub TypedTextShowsInTheLogUnlessTheLogIsDisabled()
+        UI.Run(Sub()
+                   Dim main = UI.Start()
+                   main.txtPlainText.Text = "typed plaintext"
+                   main.txtCipherText.Text = "typed ciphertext"
+                   Dim log = App.Forms.frmLog
+                   log.Show()
+                   log.btnRefresh.PerformClick()
+                   Assert.Equal("typed plaintext", log.txtplaintextlog.Text)
+                   Assert.Equal("typed ciphertext", log.txtciphertextlog.Text)
+
+                   App.Forms.frmOptions.chkDisableLog.Checked = True
+                   main.txtPlainText.Text = "not logged"
+                   main.txtCipherText.Text = "not logged"
+                   log.btnRefresh.PerformClick()
+                   Assert.Equal("typed plaintext", log.txtplaintextlog.Text)
+                   Assert.Equal("typed ciphertext", log.txtciphertextlog.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub CountCiphertextCharactersAppendsAnEntry()
+        UI.Run(Sub()
+                   Dim main = UI.Start()
+                   For Each cipher In {"first", "second text"}
+                       main.txtCipherText.Text = cipher
+                       Try
+                           main.AnagramCountToolStripMenuItem.PerformClick()
+                       Catch ex As ComponentModel.Win32Exception
+                           ' Process.Start can't hand Anagram.txt to a desktop here.
+                       End Try
+                   Next
+                   Dim entries = File.ReadAllText(UI.Beside("Anagram.txt"))
+                   Assert.Contains("Ciphertext: first" & Environment.NewLine & "Characters: 5", entries)
+                   Assert.Contains("Ciphertext: second text" & Environment.NewLine & "Characters: 11", entries)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub WatchedFolderReportsAChangedFile()
+        UI.Run(Sub()
+                   Dim folder = Directory.CreateDirectory(UI.Beside("watched")).FullName
+                   Dim main = UI.Start()
+                   File.WriteAllText(Path.Combine(folder, "changed.bin"), "old")
+                   UI.Answering(Sub() main.FileWatcherToolStripMenuItem.PerformClick(), path:=folder)
+                   Dim shown = UI.Answering(Sub()
+                                                File.WriteAllText(Path.Combine(folder, "changed.bin"), "new contents")
+                                                UI.WaitFor(Function() UI.Shown.Count > 0)
+                                            End Sub)
+                   Assert.Contains("Please Restart Program New Dictionarys Detected! Program Needs To Restart To Load New Dictionarys!!!", shown)
+                   Directory.Delete(folder, True)
+               End Sub)
+    End Sub
+
+End Class
