@@ -60,4 +60,34 @@ Public Class ToolTests
                End Sub)
     End Sub
 
+    <Theory>
+    <InlineData("Plaintext")>
+    <InlineData("Ciphertext")>
+    Sub PrintingPutsTheBoxsLinesOnAPage(which As String)
+        UI.Run(Sub()
+                   Dim main = UI.Start()
+                   Dim box = If(which = "Plaintext", main.txtPlainText, main.txtCipherText)
+                   box.Text = which & " line one" & vbCrLf & which & " line two"
+                   Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+                   Directory.CreateDirectory(folder)
+                   Dim started = DateTime.Now.AddSeconds(-1)
+                   main.ToolStripMenuItem2.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = which).PerformClick()
+                   Dim printed = ""
+                   Assert.True(UI.WaitFor(Function()
+                                              Dim page = Directory.GetFiles(folder).FirstOrDefault(Function(f) File.GetLastWriteTime(f) > started)
+                                              If page IsNot Nothing Then printed = PdfText(page)
+                                              Return printed.Contains(which & " line two")
+                                          End Function, 60), "no page came out of the printer")
+                   Assert.Contains(which & " line one", printed)
+               End Sub)
+    End Sub
+
+    Private Shared Function PdfText(pdf As String) As String
+        Using reader = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim text = reader.StandardOutput.ReadToEnd()
+            reader.WaitForExit()
+            Return text
+        End Using
+    End Function
+
 End Class

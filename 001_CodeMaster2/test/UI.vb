@@ -97,9 +97,9 @@ Module UI
     ''' <summary>The messages shown so far in the running Answering.</summary>
     Property Shown As List(Of String)
 
-    ''' <summary>Pumps messages until condition holds, for five seconds at most.</summary>
-    Function WaitFor(condition As Func(Of Boolean)) As Boolean
-        Dim until = DateTime.Now.AddSeconds(5)
+    ''' <summary>Pumps messages until condition holds, for some seconds at most.</summary>
+    Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 5) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
         While Not condition() AndAlso DateTime.Now < until
             Application.DoEvents()
             Thread.Sleep(20)
