@@ -108,7 +108,9 @@ Module UI
     End Function
 
     Private Sub AnswerDialogs(shown As List(Of String), answer As DialogResult, path As String)
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not x.IsDisposed).ToList()
+        ' Only the last dialog opened is answered: the one the user would see on top.
+        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso Not x.IsDisposed)
+        If f IsNot Nothing Then
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim result = answer
@@ -125,15 +127,17 @@ Module UI
                 Else
                     ' Types the path in the file name box and presses Open or Save.
                     f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                    f.Controls.OfType(Of Button)().ElementAt(1).PerformClick()
-                    Continue For
+                    ' Posted, so that this tick ends and the timer answers what the click opens.
+                    Dim accept = f.Controls.OfType(Of Button)().ElementAt(1)
+                    f.BeginInvoke(Sub() accept.PerformClick())
+                    Return
                 End If
             Else
-                Continue For
+                Return
             End If
             ' A message box shown from another thread is closed on its own thread.
             If f.InvokeRequired Then f.BeginInvoke(Sub() f.DialogResult = result) Else f.DialogResult = result
-        Next
+        End If
     End Sub
 
     ''' <summary>Raises a control's protected event method, as a click or a hover of the user does.</summary>
