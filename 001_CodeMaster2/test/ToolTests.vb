@@ -74,7 +74,7 @@ Public Class ToolTests
                    main.ToolStripMenuItem2.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = which).PerformClick()
                    Dim printed = ""
                    Assert.True(UI.WaitFor(Function()
-                                              Dim page = Directory.GetFiles(folder).FirstOrDefault(Function(f) File.GetLastWriteTime(f) > started)
+                                              Dim page = Directory.GetFiles(folder).Where(Function(f) File.GetLastWriteTime(f) > started).OrderBy(Function(f) File.GetLastWriteTime(f)).LastOrDefault()
                                               If page IsNot Nothing Then printed = PdfText(page)
                                               Return printed.Contains(which & " line two")
                                           End Function, 60), "no page came out of the printer")
