@@ -76,4 +76,15 @@ Public Class FileTests
                End Sub)
     End Sub
 
+    <Fact>
+    Sub FileWarningOptionWarnsBeforeTheFileIsChosen()
+        UI.Run(Sub()
+                   Dim form = App.Forms.frmEncryptDecryptFile
+                   form.Show()
+                   Assert.Empty(UI.Answering(Sub() form.Button9.PerformClick()))
+                   App.Forms.frmOptions.chkFileWarning.Checked = True
+                   Assert.StartsWith("Warning! if you forget your password", Assert.Single(UI.Answering(Sub() form.Button9.PerformClick())))
+               End Sub)
+    End Sub
+
 End Class
