@@ -44,6 +44,9 @@ Partial Public Class frmMain
             .Path = sFolder.Replace("\"c, Path.DirectorySeparatorChar)
             .NotifyFilter = Filters
             .Filter = sFilter
+            ' Its events come on the forms' thread: Mono's X11 driver locks up when the
+            ' message box of Watcher_Changed makes its window on the watcher's own thread.
+            .SynchronizingObject = Me
             .EnableRaisingEvents = True
         End With
 

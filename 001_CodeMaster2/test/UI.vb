@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.CompilerServices
 Imports System.Threading
 Imports Code_Master_2
 Imports App = Code_Master_2.My.MyProject
@@ -22,34 +23,48 @@ Module UI
         Return t
     End Function
 
-    ''' <summary>Runs a test on the forms' thread, then closes every form it left.</summary>
-    Sub Run(test As Action)
+    ''' <summary>How long a test may hold the forms' thread, and a dialog may stay open, in seconds.</summary>
+    Private Const TestLimit As Integer = 120, DialogLimit As Integer = 30
+
+    ''' <summary>The test that still holds the forms' thread past its limit, if any.</summary>
+    Private hung As String
+
+    ''' <summary>
+    ''' Runs a test on the forms' thread, then closes every form it left. A test that holds the
+    ''' thread past the limit fails, and so does every later one, as the thread is not free.
+    ''' </summary>
+    Sub Run(test As Action, <CallerMemberName> Optional name As String = Nothing)
+        If hung IsNot Nothing Then Throw New TimeoutException("The forms' thread is still held by " & hung)
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim
-            work.Add(Sub()
-                         Try
-                             test()
-                         Catch ex As Exception
-                             failure = ex
-                         Finally
-                             Reset()
-                             done.Set()
-                         End Try
-                     End Sub)
-            done.Wait()
-        End Using
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         test()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         Reset()
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromSeconds(TestLimit)) Then
+            hung = name
+            Throw New TimeoutException(name & " did not end within " & TestLimit & " s")
+        End If
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     Private ReadOnly started As New List(Of frmMain)
 
     Private Sub Reset()
-        ' A main window's watcher outlives the window: stop it, so that it reports to no later test.
+        ' A main window's watcher outlives the window: stop it, so that it reports to no later test,
+        ' and answer now the changes that it has already handed to the forms' thread.
         For Each main In started.Concat(Application.OpenForms.OfType(Of frmMain)())
             Dim watcher = main.GetType().GetField("_Watcher", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
             If watcher IsNot Nothing Then DirectCast(watcher, FileSystemWatcher).Dispose()
         Next
         started.Clear()
+        Answering(AddressOf Application.DoEvents)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
@@ -81,16 +96,28 @@ Module UI
 
     ''' <summary>
     ''' Runs action, answering each message box with answer and each file or folder dialog with
-    ''' path (Cancel where path is Nothing). Returns the messages shown.
+    ''' path (Cancel where path is Nothing). Returns the messages shown. A dialog still open
+    ''' past the limit is cancelled, and Answering fails.
     ''' </summary>
     Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional path As String = Nothing) As List(Of String)
         Dim shown As New List(Of String)
         UI.Shown = shown
+        Dim until = DateTime.Now.AddSeconds(DialogLimit)
+        Dim unanswered As String = Nothing
         Using timer As New System.Windows.Forms.Timer With {.Interval = 20}
-            AddHandler timer.Tick, Sub() AnswerDialogs(shown, answer, path)
+            AddHandler timer.Tick, Sub()
+                                       Dim f = TopDialog()
+                                       If DateTime.Now < until Then
+                                           AnswerDialogs(shown, answer, path)
+                                       ElseIf f IsNot Nothing Then
+                                           unanswered = f.Text
+                                           f.DialogResult = DialogResult.Cancel
+                                       End If
+                                   End Sub
             timer.Start()
             action()
         End Using
+        If unanswered IsNot Nothing Then Throw New TimeoutException("The dialog """ & unanswered & """ was still open after " & DialogLimit & " s")
         Return shown
     End Function
 
@@ -107,17 +134,19 @@ Module UI
         Return condition()
     End Function
 
+    ''' <summary>The last dialog opened: the one the user would see on top, and the only one answered.</summary>
+    Private Function TopDialog() As Form
+        Return Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso Not x.IsDisposed)
+    End Function
+
     Private Sub AnswerDialogs(shown As List(Of String), answer As DialogResult, path As String)
-        ' Only the last dialog opened is answered: the one the user would see on top.
-        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso Not x.IsDisposed)
+        Dim f = TopDialog()
         If f IsNot Nothing Then
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim result = answer
             If text IsNot Nothing Then
-                SyncLock shown
-                    shown.Add(CStr(text.GetValue(f)))
-                End SyncLock
+                shown.Add(CStr(text.GetValue(f)))
             ElseIf owner IsNot Nothing Then
                 Dim dialog = owner.GetValue(f)
                 If path Is Nothing Then
@@ -135,8 +164,7 @@ Module UI
             Else
                 Return
             End If
-            ' A message box shown from another thread is closed on its own thread.
-            If f.InvokeRequired Then f.BeginInvoke(Sub() f.DialogResult = result) Else f.DialogResult = result
+            f.DialogResult = result
         End If
     End Sub
 
