@@ -32,6 +32,16 @@ Public Class frmOptions
 
     End Sub
 
+    Private Sub chkWordWrap_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWordWrap.CheckedChanged
+        If chkWordWrap.Checked = True Then
+            frmMain.txtPlainText.WordWrap = True
+            frmMain.txtCipherText.WordWrap = True
+        Else
+            frmMain.txtPlainText.WordWrap = False
+            frmMain.txtCipherText.WordWrap = False
+        End If
+    End Sub
+
 
     ''' <summary>
     ''' The input and output count labels are always switched together.

@@ -113,6 +113,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub WordWrapOptionTurnsWrappingOffAndOn()
+        UI.Run(Sub()
+                   Dim main = UI.Start()
+                   App.Forms.frmOptions.chkWordWrap.Checked = False
+                   Assert.False(main.txtPlainText.WordWrap Or main.txtCipherText.WordWrap)
+                   App.Forms.frmOptions.chkWordWrap.Checked = True
+                   Assert.True(main.txtPlainText.WordWrap And main.txtCipherText.WordWrap)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub HoverShowsAHintInTheStatusBar()
         UI.Run(Sub()
                    Dim main = UI.Start()
