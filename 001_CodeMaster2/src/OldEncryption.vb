@@ -14,6 +14,7 @@ Module OldEncryption
         Dim I As Int32, PCode As Int16, Ckey As Int16
         Dim tShift As Int16
 
+        key = TrimText(key, True, False, False, False)
         If Len(key) <> 1 Then
             MsgBox("The Shift Key must be one letter, representing the begin of the shifted row.", MsgBoxStyle.Critical)
             Exit Function
@@ -37,6 +38,7 @@ Module OldEncryption
         Dim I As Int32, CCode As Int16, PKey As Int16
         Dim tShift As Int16
 
+        key = TrimText(key, True, False, False, False)
         If Len(key) <> 1 Then
             MsgBox("The Shift Key must be one letter, representing the begin of the shifted row.", MsgBoxStyle.Critical)
             Exit Function

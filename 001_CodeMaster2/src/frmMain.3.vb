@@ -31,7 +31,7 @@ Partial Public Class frmMain
             Return 0
         Else
             ' Use Split to break the string into an array of words.
-            Return text.Split(New Char() {" "c}).Count
+            Return text.Split(New Char() {" "c, ControlChars.Cr, ControlChars.Lf, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries).Count
         End If
     End Function
 
@@ -47,7 +47,7 @@ Partial Public Class frmMain
         Dim encryptor As ICryptoTransform = RijndaelCSP.CreateEncryptor()
 
         ' Encode the txtPlainText into a byte array.
-        Dim bytesToEncrypt As Byte() = ASCIIEncoding.ASCII.GetBytes(txtPlainText.Text)
+        Dim bytesToEncrypt As Byte() = Encoding.UTF8.GetBytes(txtPlainText.Text)
         txtCipherText.Text = Convert.ToBase64String(encryptor.TransformFinalBlock(bytesToEncrypt, 0, bytesToEncrypt.Length))
     End Sub
 End Class

@@ -136,7 +136,7 @@ Partial Public Class frmMain
                         Dim crypto As ICryptoTransform = raijndael.CreateDecryptor()
                         ByteVar = System.Convert.FromBase64String(txtCipherText.Text)
 
-                        txtPlainText.Text = Encoding.ASCII.GetString(crypto.TransformFinalBlock(ByteVar, 0, ByteVar.Length))
+                        txtPlainText.Text = Encoding.UTF8.GetString(crypto.TransformFinalBlock(ByteVar, 0, ByteVar.Length))
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try

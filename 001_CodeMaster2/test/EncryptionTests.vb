@@ -29,9 +29,9 @@ Public Class EncryptionTests
     <InlineData("Twofish", "Hello, Wörld!", "password", Nothing, "salt", "Hello, Wörld!")>
     <InlineData("Rijndael", "Hello, Wörld!", "password", Nothing, "salt", "Hello, Wörld!")>
     <InlineData("RC2", "Hello, Wörld!", "password", Nothing, "salt", "Hello, Wörld!")>
-    <InlineData("RijndaelManaged", "Hello, World!", "password", Nothing, Nothing, "Hello, World!")>
+    <InlineData("RijndaelManaged", "Hello, Wörld!", "password", Nothing, Nothing, "Hello, Wörld!")>
     <InlineData("ADFGVX Cipher", "Attack at dawn", "SQUARE", "COLUMNS", Nothing, "ATTACKATDAWN")>
-    <InlineData("Ceasar Shift", "Attack at dawn", "D", Nothing, Nothing, "ATTACKATDAWN")>
+    <InlineData("Ceasar Shift", "Attack at dawn", "d", Nothing, Nothing, "ATTACKATDAWN")>
     <InlineData("Columnar Transposition", "Attack at dawn", "BACKSTAGE", Nothing, Nothing, "ATTACKATDAWN")>
     <InlineData("Double Columnar Transposition", "Attack at dawn", "BACKSTAGE", "ZEBRAS", Nothing, "ATTACKATDAWN")>
     <InlineData("Monoalphabetic", "attack at dawn", "abcdefghijklmnopqrstuvwxyz", "qwertyuiopasdfghjklzxcvbnm", Nothing, "attack at dawn")>
@@ -72,6 +72,7 @@ Public Class EncryptionTests
 
     <Theory>
     <InlineData("Ceasar Shift", "DE", Nothing, "The Shift Key must be one letter, representing the begin of the shifted row.")>
+    <InlineData("Ceasar Shift", "5", Nothing, "The Shift Key must be one letter, representing the begin of the shifted row.")>
     <InlineData("Columnar Transposition", "KEY", Nothing, "The Columnar Key is too short.")>
     <InlineData("ADFGVX Cipher", "AB", "COLUMNS", "The Square Key is too small.")>
     <InlineData("Straddling Checkerboard", "SHORT", Nothing, "The Checkerboard Key must be at least 10 characters.")>
@@ -95,9 +96,17 @@ Public Class EncryptionTests
 
     <Fact>
     Sub LibraryDESGivesTheTextBack()
-        Dim cipher = EncryptString.StringEncryptDES("passkey", "Hello World")
-        Assert.NotEqual("Hello World", cipher)
-        Assert.Equal("Hello World", EncryptString.StringDecryptDES("passkey", cipher))
+        Dim cipher = EncryptString.StringEncryptDES("passkey", "Hello Wörld")
+        Assert.NotEqual("Hello Wörld", cipher)
+        Assert.Equal("Hello Wörld", EncryptString.StringDecryptDES("passkey", cipher))
+    End Sub
+
+    <Fact>
+    Sub LibraryTranspositionWithXorLeavesNoFillerOfAPartGrid()
+        Dim cipher = EncryptString.Transposition("abcde", 2, 2, True, False)
+        Assert.Equal(5, cipher.Length)
+        Assert.Equal("abcde", EncryptString.Transposition(cipher, 2, 2, True, False))
+        Assert.Equal("abcde", EncryptString.Transposition(EncryptString.Transposition("abcde", 2, 2, True, True), 2, 2, True, False))
     End Sub
 
     <Fact>

@@ -30,7 +30,7 @@ namespace Cryptography
 			des.Key = md5.ComputeHash(Encoding.ASCII.GetBytes(passkey)).Take(8).ToArray();
 			des.Mode = CipherMode.ECB;
 			engine = des.CreateEncryptor();
-			byte[] buffer = Encoding.ASCII.GetBytes(text);
+			byte[] buffer = Encoding.UTF8.GetBytes(text);
 			text = Convert.ToBase64String(engine.TransformFinalBlock(buffer, 0, buffer.Length));
 			return text;
 		}
@@ -43,7 +43,7 @@ namespace Cryptography
 			des.Mode = CipherMode.ECB;
 			engine = des.CreateDecryptor();
 			byte[] buffer = Convert.FromBase64String(text);
-			text = Encoding.ASCII.GetString(engine.TransformFinalBlock(buffer, 0, buffer.Length));
+			text = Encoding.UTF8.GetString(engine.TransformFinalBlock(buffer, 0, buffer.Length));
 			return text;
 		}
 		public static string StringEncryptRijndael(string plainText, string passPhrase, string saltValue, string hashAlgorithm, int passwordIterations, string initVector, int keySize)
@@ -96,7 +96,9 @@ namespace Cryptography
 			memoryStream = new MemoryStream(cipherTextBytes);
 			cryptoStream = new CryptoStream(memoryStream, decryptor, CryptoStreamMode.Read);
 			plainTextBytes = new byte[cipherTextBytes.Length + 1];
-			byteCount = cryptoStream.Read(plainTextBytes, 0, plainTextBytes.Length);
+			int read;
+			while ((read = cryptoStream.Read(plainTextBytes, byteCount, plainTextBytes.Length - byteCount)) > 0)
+				byteCount += read;
 			memoryStream.Close();
 			cryptoStream.Close();
 			plainText = Encoding.UTF8.GetString(plainTextBytes, 0, byteCount);
@@ -206,7 +208,7 @@ namespace Cryptography
 					for (; J <= TempString.Length; )
 					{
 						if (CHKXOR)
-							Temp = Temp + Strings.Replace(Strings.Mid(TempString, K, 1), Strings.Chr(1 ^ XOR).ToString(), "", 1, -1, CompareMethod.Binary);
+							Temp = Temp + Strings.Replace(Strings.Replace(Strings.Mid(TempString, K, 1), Strings.Chr(1 ^ XOR).ToString(), "", 1, -1, CompareMethod.Binary), Convert.ToChar(1).ToString(), "", 1, -1, CompareMethod.Binary);
 						else
 							Temp = Temp + Strings.Replace(Strings.Mid(TempString, K, 1), Convert.ToChar(1).ToString(), "", 1, -1, CompareMethod.Binary);
 						J = J + 1;
