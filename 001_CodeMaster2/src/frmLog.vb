@@ -5,11 +5,10 @@ Public Class frmLog
         Dim PTFileExist As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath & "\log\plaintext.txt")
         Try
 
-            ' Either file existing triggers both reads; a missing one throws, and both boxes keep
-            ' their old text because neither is assigned until both reads succeed.
+            ' Either file existing triggers the reads; a missing one reads as empty.
             If CTFileexist = True Or PTFileExist = True Then
-                Dim CTFileexistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\plaintext.txt")
-                Dim PTFileExistcontent As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\ciphertext.txt")
+                Dim CTFileexistcontent As String = If(PTFileExist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\plaintext.txt"), "")
+                Dim PTFileExistcontent As String = If(CTFileexist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\ciphertext.txt"), "")
 
                 txtplaintextlog.Text = CTFileexistcontent
                 txtciphertextlog.Text = PTFileExistcontent

@@ -202,9 +202,16 @@ Partial Public Class frmMain
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             FileName = SaveFileDialog1.FileName
             Dim plain As IO.StreamWriter
-            plain = New IO.StreamWriter(FileName, False)
-            plain.Write(txtPlainText.Text)
-            plain.Close()
+            Try
+                plain = New IO.StreamWriter(FileName, False)
+                Try
+                    plain.Write(txtPlainText.Text)
+                Finally
+                    plain.Close()
+                End Try
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
             plain = Nothing
         End If
     End Sub
@@ -220,9 +227,16 @@ Partial Public Class frmMain
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             FileName = SaveFileDialog1.FileName
             Dim cipher As IO.StreamWriter
-            cipher = New IO.StreamWriter(FileName, False)
-            cipher.Write(txtCipherText.Text)
-            cipher.Close()
+            Try
+                cipher = New IO.StreamWriter(FileName, False)
+                Try
+                    cipher.Write(txtCipherText.Text)
+                Finally
+                    cipher.Close()
+                End Try
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
             cipher = Nothing
         End If
     End Sub

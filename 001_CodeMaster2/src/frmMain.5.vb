@@ -99,7 +99,7 @@ Partial Public Class frmMain
 
         'point the filewatcher at the dictionary folder
         'so that new dictionarys are detected.
-        AddWatch(Application.StartupPath & "\Dictionarys\", "*.txt", NotifyFilters.Size)
+        If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Dictionarys\") Then AddWatch(Application.StartupPath & "\Dictionarys\", "*.txt", NotifyFilters.Size)
 
 
         Dim FoundPass As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\password.pw")
@@ -116,9 +116,9 @@ Partial Public Class frmMain
 
         End If
 
-        LocateAndAddNewDictionarys(Application.StartupPath + "\Dictionarys\")
+        If My.Computer.FileSystem.DirectoryExists(Application.StartupPath + "\Dictionarys\") Then LocateAndAddNewDictionarys(Application.StartupPath + "\Dictionarys\")
 
-        cboDictionary.SelectedIndex = 0
+        If cboDictionary.Items.Count > 0 Then cboDictionary.SelectedIndex = 0
 
         cboAlgorithm.SelectedIndex = 0
 
@@ -251,6 +251,7 @@ Partial Public Class frmMain
             Case "Double Columnar Transposition"
                 lbl1.Text = "1st Columnar Key"
                 lbl2.Text = "2nd Columnar Key"
+                lbl3.Text = ""
                 txtKey1.Visible = True
                 txtKey2.Visible = True
                 txtKey3.Visible = False

@@ -49,6 +49,7 @@ Partial Class frmOptions
         Me.RadioButton3 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
+        Me.Panel1 = New System.Windows.Forms.Panel
         Me.chkCipherPassword = New System.Windows.Forms.CheckBox
         Me.chkPlainPassword = New System.Windows.Forms.CheckBox
         Me.chkCipherFont = New System.Windows.Forms.CheckBox
@@ -294,9 +295,10 @@ Partial Class frmOptions
         Me.TabPage4.Controls.Add(Me.RadioButton6)
         Me.TabPage4.Controls.Add(Me.RadioButton5)
         Me.TabPage4.Controls.Add(Me.RadioButton4)
-        Me.TabPage4.Controls.Add(Me.RadioButton3)
-        Me.TabPage4.Controls.Add(Me.RadioButton2)
-        Me.TabPage4.Controls.Add(Me.RadioButton1)
+        Me.Panel1.Controls.Add(Me.RadioButton3)
+        Me.Panel1.Controls.Add(Me.RadioButton2)
+        Me.Panel1.Controls.Add(Me.RadioButton1)
+        Me.TabPage4.Controls.Add(Me.Panel1)
         Me.TabPage4.Controls.Add(Me.chkCipherPassword)
         Me.TabPage4.Controls.Add(Me.chkPlainPassword)
         Me.TabPage4.Controls.Add(Me.chkCipherFont)
@@ -347,7 +349,7 @@ Partial Class frmOptions
         'RadioButton3
         '
         Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(104, 43)
+        Me.RadioButton3.Location = New System.Drawing.Point(0, 37)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(62, 17)
         Me.RadioButton3.TabIndex = 19
@@ -358,7 +360,7 @@ Partial Class frmOptions
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(104, 26)
+        Me.RadioButton2.Location = New System.Drawing.Point(0, 20)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(58, 17)
         Me.RadioButton2.TabIndex = 18
@@ -369,13 +371,20 @@ Partial Class frmOptions
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(104, 6)
+        Me.RadioButton1.Location = New System.Drawing.Point(0, 0)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(50, 17)
         Me.RadioButton1.TabIndex = 17
         Me.RadioButton1.TabStop = True
         Me.RadioButton1.Text = "lower"
         Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'Panel1
+        '
+        Me.Panel1.Location = New System.Drawing.Point(104, 6)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(70, 56)
+        Me.Panel1.TabIndex = 17
         '
         'chkCipherPassword
         '
@@ -500,6 +509,7 @@ Partial Class frmOptions
     Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton

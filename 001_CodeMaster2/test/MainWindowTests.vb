@@ -56,6 +56,9 @@ Public Class MainWindowTests
                    main.txtPlainText.Text = "unchanged"
                    UI.Answering(Sub() main.plaintextmnu.PerformClick())
                    Assert.Equal("unchanged", main.txtPlainText.Text)
+                   ' A file that can't be written is reported, and the text stays.
+                   Assert.Contains("/proc/saved.txt", Assert.Single(UI.Answering(Sub() main.PlainTextToolStripMenuItem.PerformClick(), path:="/proc/saved.txt")))
+                   Assert.Equal("unchanged", main.txtPlainText.Text)
                    File.Delete(saved)
                End Sub)
     End Sub
@@ -103,6 +106,7 @@ Public Class MainWindowTests
                    Assert.False(main.StatusBar.Visible)
                    options.RadioButton3.Checked = True
                    options.RadioButton4.Checked = True
+                   Assert.True(options.RadioButton3.Checked)
                    Assert.Equal(CharacterCasing.Upper, main.txtPlainText.CharacterCasing)
                    Assert.Equal(CharacterCasing.Lower, main.txtCipherText.CharacterCasing)
                    options.chkPlainPassword.Checked = True

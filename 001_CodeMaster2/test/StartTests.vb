@@ -18,6 +18,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub MainWindowLoadsWithTheDictionaryFolderMissingOrEmpty()
+        UI.Run(Sub()
+                   Dim folder = UI.Beside("Dictionarys")
+                   Directory.Move(folder, folder & ".away")
+                   Try
+                       Assert.Equal("AES", UI.Start().cboAlgorithm.Text)
+                       UI.Reset()
+                       Directory.CreateDirectory(folder)
+                       Dim main = UI.Start()
+                       Assert.Equal("AES", main.cboAlgorithm.Text)
+                       Assert.Empty(main.cboDictionary.Items)
+                   Finally
+                       UI.Reset()
+                       If Directory.Exists(folder) Then Directory.Delete(folder)
+                       Directory.Move(folder & ".away", folder)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub ShowFileTurnsNotificationsOn()
         UI.Run(Sub()
                    File.WriteAllText(UI.Beside("show"), "")

@@ -56,7 +56,7 @@ Module UI
 
     Private ReadOnly started As New List(Of frmMain)
 
-    Private Sub Reset()
+    Sub Reset()
         ' A main window's watcher outlives the window: stop it, so that it reports to no later test,
         ' and answer now the changes that it has already handed to the forms' thread.
         For Each main In started.Concat(Application.OpenForms.OfType(Of frmMain)())
