@@ -47,6 +47,8 @@ Partial Public Class frmMain
                 strLine = objStreamToPrint.ReadLine()
             End If
         End While
+        ' Another page follows while the stream holds more lines.
+        e.HasMorePages = objStreamToPrint.Peek() <> -1
 
     End Sub
 
@@ -128,7 +130,9 @@ Partial Public Class frmMain
             ' maxValue is exclusive, so the number is between 1 and 999999998.
             RandNum = NextSecureInt(1, 999999999)
             txtKey1.Text = RandNum
+            RandNum = NextSecureInt(1, 999999999)
             txtKey2.Text = RandNum
+            RandNum = NextSecureInt(1, 999999999)
             txtKey3.Text = RandNum
         End If
     End Sub

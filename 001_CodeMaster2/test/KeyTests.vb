@@ -33,11 +33,7 @@ Public Class KeyTests
                                Assert.InRange(Integer.Parse(key), 1, 999999998)
                        End Select
                    Next
-                   If kind = "Random-Number Generator" Then
-                       Assert.Single(keys.Skip(1).Distinct())
-                   Else
-                       Assert.Equal(4, keys.Distinct().Count())
-                   End If
+                   Assert.Equal(4, keys.Distinct().Count())
                End Sub)
     End Sub
 

@@ -63,11 +63,11 @@ Public Class ToolTests
     <Theory>
     <InlineData("Plaintext")>
     <InlineData("Ciphertext")>
-    Sub PrintingPutsTheBoxsLinesOnAPage(which As String)
+    Sub PrintingPutsTheBoxsLinesOnPages(which As String)
         UI.Run(Sub()
                    Dim main = UI.Start()
                    Dim box = If(which = "Plaintext", main.txtPlainText, main.txtCipherText)
-                   box.Text = which & " line one" & vbCrLf & which & " line two"
+                   box.Text = String.Join(vbCrLf, Enumerable.Range(1, 100).Select(Function(n) which & " line " & n))
                    Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
                    Directory.CreateDirectory(folder)
                    Dim started = DateTime.Now.AddSeconds(-1)
@@ -76,9 +76,9 @@ Public Class ToolTests
                    Assert.True(UI.WaitFor(Function()
                                               Dim page = Directory.GetFiles(folder).Where(Function(f) File.GetLastWriteTime(f) > started).OrderBy(Function(f) File.GetLastWriteTime(f)).LastOrDefault()
                                               If page IsNot Nothing Then printed = PdfText(page)
-                                              Return printed.Contains(which & " line two")
-                                          End Function, 60), "no page came out of the printer")
-                   Assert.Contains(which & " line one", printed)
+                                              Return printed.Contains(which & " line 100")
+                                          End Function, 60), "the last line did not come out of the printer")
+                   Assert.Contains(which & " line 1" & vbLf, printed)
                End Sub)
     End Sub
 
