@@ -77,6 +77,7 @@ Public Class EncryptionTests
     <InlineData("ADFGVX Cipher", "AB", "COLUMNS", "The Square Key is too small.")>
     <InlineData("Straddling Checkerboard", "SHORT", Nothing, "The Checkerboard Key must be at least 10 characters.")>
     <InlineData("Vigenére", "K", Nothing, "Key size too small")>
+    <InlineData("Transposition", "0", "4", "Rows and Columns must each be at least 1.")>
     Sub ClassicalKeyThatIsTooShortIsRefused(algorithm As String, key1 As String, key2 As String, message As String)
         UI.Run(Sub()
                    Dim main = UI.Start()

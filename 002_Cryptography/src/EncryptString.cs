@@ -145,6 +145,9 @@ namespace Cryptography
 			int XOR = 165;
 			R = Convert.ToInt32(Math.Round(Conversion.Val(Rows)));
 			C = Convert.ToInt32(Math.Round(Conversion.Val(Columns)));
+			// An empty grid would never move on through the text.
+			if (R < 1 || C < 1)
+				throw new ArgumentException("Rows and Columns must each be at least 1.");
 			T = new string[R + 1, C + 1];
 			Temp = "";
 			for (I = 1; I <= text.Length;)
