@@ -99,7 +99,8 @@ Partial Public Class frmMain
 
         'point the filewatcher at the dictionary folder
         'so that new dictionarys are detected.
-        If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Dictionarys\") Then AddWatch(Application.StartupPath & "\Dictionarys\", "*.txt", NotifyFilters.Size)
+        Dim FoundDictionarys As Boolean = My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\Dictionarys\")
+        If FoundDictionarys Then AddWatch(Application.StartupPath & "\Dictionarys\", "*.txt", NotifyFilters.Size)
 
 
         Dim FoundPass As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\password.pw")
@@ -116,7 +117,7 @@ Partial Public Class frmMain
 
         End If
 
-        If My.Computer.FileSystem.DirectoryExists(Application.StartupPath + "\Dictionarys\") Then LocateAndAddNewDictionarys(Application.StartupPath + "\Dictionarys\")
+        If FoundDictionarys Then LocateAndAddNewDictionarys(Application.StartupPath + "\Dictionarys\")
 
         If cboDictionary.Items.Count > 0 Then cboDictionary.SelectedIndex = 0
 
