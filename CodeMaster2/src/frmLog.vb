@@ -7,11 +7,11 @@ Public Class frmLog
 
             ' Either file existing triggers the reads; a missing one reads as empty.
             If CTFileexist = True Or PTFileExist = True Then
-                Dim CTFileexistcontent As String = If(PTFileExist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\plaintext.txt"), "")
-                Dim PTFileExistcontent As String = If(CTFileexist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\ciphertext.txt"), "")
+                Dim PTFileExistcontent As String = If(PTFileExist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\plaintext.txt"), "")
+                Dim CTFileexistcontent As String = If(CTFileexist, My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\log\ciphertext.txt"), "")
 
-                txtplaintextlog.Text = CTFileexistcontent
-                txtciphertextlog.Text = PTFileExistcontent
+                txtplaintextlog.Text = PTFileExistcontent
+                txtciphertextlog.Text = CTFileexistcontent
             End If
         Catch ex As Exception
             ' Any read failure only shows its message; the form stays open.

@@ -84,8 +84,8 @@ Partial Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        Dim FoundPassword As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\show")
-        If FoundPassword = True Then
+        Dim FoundShow As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath + "\show")
+        If FoundShow = True Then
             frmOptions.chkNotify.Checked = True
 
         End If
