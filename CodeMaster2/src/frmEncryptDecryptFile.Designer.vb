@@ -25,10 +25,10 @@ Partial Class frmEncryptDecryptFile
         Me.FolderBrowserDialog = New System.Windows.Forms.FolderBrowserDialog
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
-        Me.Txt5523 = New System.Windows.Forms.TextBox
+        Me.TxtDecryptionPassword = New System.Windows.Forms.TextBox
         Me.Label17 = New System.Windows.Forms.Label
         Me.CmdBrowse35 = New System.Windows.Forms.Button
-        Me.Txt5555 = New System.Windows.Forms.TextBox
+        Me.TxtFilePath = New System.Windows.Forms.TextBox
         Me.Label18 = New System.Windows.Forms.Label
         Me.TabPage4 = New System.Windows.Forms.TabPage
         Me.txtFileToDecrypt = New System.Windows.Forms.TextBox
@@ -78,10 +78,10 @@ Partial Class frmEncryptDecryptFile
         Me.TabPage9 = New System.Windows.Forms.TabPage
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Label20 = New System.Windows.Forms.Label
-        Me.txt1234 = New System.Windows.Forms.TextBox
+        Me.TxtDecryptFileName = New System.Windows.Forms.TextBox
         Me.Button8 = New System.Windows.Forms.Button
         Me.Label19 = New System.Windows.Forms.Label
-        Me.txtqwer = New System.Windows.Forms.TextBox
+        Me.TxtDecryptPassword = New System.Windows.Forms.TextBox
         Me.CmdDecryption = New System.Windows.Forms.Button
         Me.TabPage8 = New System.Windows.Forms.TabPage
         Me.CdmEncryption = New System.Windows.Forms.Button
@@ -130,14 +130,14 @@ Partial Class frmEncryptDecryptFile
         '
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         '
-        'Txt5523
+        'TxtDecryptionPassword
         '
-        Me.Txt5523.Location = New System.Drawing.Point(178, 53)
-        Me.Txt5523.MaxLength = 30
-        Me.Txt5523.Name = "Txt5523"
-        Me.Txt5523.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.Txt5523.Size = New System.Drawing.Size(162, 20)
-        Me.Txt5523.TabIndex = 4
+        Me.TxtDecryptionPassword.Location = New System.Drawing.Point(178, 53)
+        Me.TxtDecryptionPassword.MaxLength = 30
+        Me.TxtDecryptionPassword.Name = "TxtDecryptionPassword"
+        Me.TxtDecryptionPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.TxtDecryptionPassword.Size = New System.Drawing.Size(162, 20)
+        Me.TxtDecryptionPassword.TabIndex = 4
         '
         'Label17
         '
@@ -157,12 +157,12 @@ Partial Class frmEncryptDecryptFile
         Me.CmdBrowse35.Text = "..."
         Me.CmdBrowse35.UseVisualStyleBackColor = True
         '
-        'Txt5555
+        'TxtFilePath
         '
-        Me.Txt5555.Location = New System.Drawing.Point(62, 13)
-        Me.Txt5555.Name = "Txt5555"
-        Me.Txt5555.Size = New System.Drawing.Size(278, 20)
-        Me.Txt5555.TabIndex = 1
+        Me.TxtFilePath.Location = New System.Drawing.Point(62, 13)
+        Me.TxtFilePath.Name = "TxtFilePath"
+        Me.TxtFilePath.Size = New System.Drawing.Size(278, 20)
+        Me.TxtFilePath.TabIndex = 1
         '
         'Label18
         '
@@ -586,12 +586,12 @@ Partial Class frmEncryptDecryptFile
         Me.Label20.Size = New System.Drawing.Size(53, 13)
         Me.Label20.TabIndex = 0
         '
-        'txt1234
+        'TxtDecryptFileName
         '
-        Me.txt1234.Location = New System.Drawing.Point(63, 13)
-        Me.txt1234.Name = "txt1234"
-        Me.txt1234.Size = New System.Drawing.Size(278, 20)
-        Me.txt1234.TabIndex = 1
+        Me.TxtDecryptFileName.Location = New System.Drawing.Point(63, 13)
+        Me.TxtDecryptFileName.Name = "TxtDecryptFileName"
+        Me.TxtDecryptFileName.Size = New System.Drawing.Size(278, 20)
+        Me.TxtDecryptFileName.TabIndex = 1
         '
         'Button8
         '
@@ -610,14 +610,14 @@ Partial Class frmEncryptDecryptFile
         Me.Label19.Size = New System.Drawing.Size(113, 13)
         Me.Label19.TabIndex = 3
         '
-        'txtqwer
+        'TxtDecryptPassword
         '
-        Me.txtqwer.Location = New System.Drawing.Point(122, 53)
-        Me.txtqwer.MaxLength = 30
-        Me.txtqwer.Name = "txtqwer"
-        Me.txtqwer.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.txtqwer.Size = New System.Drawing.Size(218, 20)
-        Me.txtqwer.TabIndex = 4
+        Me.TxtDecryptPassword.Location = New System.Drawing.Point(122, 53)
+        Me.TxtDecryptPassword.MaxLength = 30
+        Me.TxtDecryptPassword.Name = "TxtDecryptPassword"
+        Me.TxtDecryptPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.TxtDecryptPassword.Size = New System.Drawing.Size(218, 20)
+        Me.TxtDecryptPassword.TabIndex = 4
         '
         'CmdDecryption
         '
@@ -1019,10 +1019,10 @@ Partial Class frmEncryptDecryptFile
     Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents Txt5523 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDecryptionPassword As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents CmdBrowse35 As System.Windows.Forms.Button
-    Friend WithEvents Txt5555 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFilePath As System.Windows.Forms.TextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents txtFileToDecrypt As System.Windows.Forms.TextBox
@@ -1072,10 +1072,10 @@ Partial Class frmEncryptDecryptFile
     Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents txt1234 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDecryptFileName As System.Windows.Forms.TextBox
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents txtqwer As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDecryptPassword As System.Windows.Forms.TextBox
     Friend WithEvents CmdDecryption As System.Windows.Forms.Button
     Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
     Friend WithEvents CdmEncryption As System.Windows.Forms.Button

@@ -60,8 +60,8 @@ Partial Class frmMain
     Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents conExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BaEnToBack As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeToFront As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EncipherToBack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DecipherToBack As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
@@ -70,11 +70,11 @@ Partial Class frmMain
     Friend WithEvents ShowKey2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HideKey2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ShowDESTransEncryption As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowSecurityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents txtKey3 As System.Windows.Forms.TextBox
     Friend WithEvents CreditsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DictAttackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProtectCodeMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PlaintextToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CiphertextToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem

@@ -349,15 +349,15 @@ Partial Public Class frmMain
         txtPlainText.CharacterCasing = CharacterCasing.Normal
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles readkey1.Click
+    Private Sub readkey1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles readkey1.Click
         MsgBox(txtKey1.Text)
     End Sub
 
-    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles readkey2.Click
+    Private Sub readkey2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles readkey2.Click
         MsgBox(txtKey2.Text)
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conExit.Click
+    Private Sub conExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conExit.Click
         Application.Exit()
     End Sub
 
@@ -369,11 +369,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub DeToFront_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeToFront.Click
+    Private Sub DecipherToBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DecipherToBack.Click
         btnDecipher.SendToBack()
     End Sub
 
-    Private Sub BaEnToBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaEnToBack.Click
+    Private Sub EncipherToBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EncipherToBack.Click
         btnEncipher.SendToBack()
     End Sub
 

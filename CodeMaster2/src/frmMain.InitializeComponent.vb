@@ -26,7 +26,7 @@ Partial Public Class frmMain
         Me.Exitmnu = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DictAttackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProtectCodeMasterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FileWatcherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AnagramCountToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -52,7 +52,7 @@ Partial Public Class frmMain
         Me.cboDictionary = New System.Windows.Forms.ComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ShowDESTransEncryption = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ShowSecurityToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.HideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HideKey2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -61,8 +61,8 @@ Partial Public Class frmMain
         Me.ShowKey2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.SendInstructionsToBackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DeToFront = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BaEnToBack = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DecipherToBack = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EncipherToBack = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.readkey1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.readkey2 = New System.Windows.Forms.ToolStripMenuItem()
@@ -217,16 +217,16 @@ Partial Public Class frmMain
         '
         'ToolsToolStripMenuItem
         '
-        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DictAttackToolStripMenuItem, Me.RandToolStripMenuItem, Me.FileWatcherToolStripMenuItem, Me.AnagramCountToolStripMenuItem, Me.LogToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ProtectCodeMasterToolStripMenuItem, Me.RandToolStripMenuItem, Me.FileWatcherToolStripMenuItem, Me.AnagramCountToolStripMenuItem, Me.LogToolStripMenuItem})
         Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
         Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.ToolsToolStripMenuItem.Text = "&Tools"
         '
-        'DictAttackToolStripMenuItem
+        'ProtectCodeMasterToolStripMenuItem
         '
-        Me.DictAttackToolStripMenuItem.Name = "DictAttackToolStripMenuItem"
-        Me.DictAttackToolStripMenuItem.Size = New System.Drawing.Size(213, 22)
-        Me.DictAttackToolStripMenuItem.Text = "Protect Code Master"
+        Me.ProtectCodeMasterToolStripMenuItem.Name = "ProtectCodeMasterToolStripMenuItem"
+        Me.ProtectCodeMasterToolStripMenuItem.Size = New System.Drawing.Size(213, 22)
+        Me.ProtectCodeMasterToolStripMenuItem.Text = "Protect Code Master"
         '
         'RandToolStripMenuItem
         '
@@ -456,16 +456,16 @@ Partial Public Class frmMain
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowDESTransEncryption, Me.ToolStripSeparator8, Me.HideToolStripMenuItem, Me.HideKey2ToolStripMenuItem, Me.ToolStripSeparator1, Me.ShowKey1ToolStripMenuItem, Me.ShowKey2ToolStripMenuItem, Me.ToolStripSeparator4, Me.SendInstructionsToBackToolStripMenuItem, Me.DeToFront, Me.BaEnToBack, Me.ToolStripSeparator3, Me.readkey1, Me.readkey2, Me.ToolStripSeparator6, Me.conExit})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ShowSecurityToolStripMenuItem, Me.ToolStripSeparator8, Me.HideToolStripMenuItem, Me.HideKey2ToolStripMenuItem, Me.ToolStripSeparator1, Me.ShowKey1ToolStripMenuItem, Me.ShowKey2ToolStripMenuItem, Me.ToolStripSeparator4, Me.SendInstructionsToBackToolStripMenuItem, Me.DecipherToBack, Me.EncipherToBack, Me.ToolStripSeparator3, Me.readkey1, Me.readkey2, Me.ToolStripSeparator6, Me.conExit})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(223, 276)
         '
-        'ShowDESTransEncryption
+        'ShowSecurityToolStripMenuItem
         '
-        Me.ShowDESTransEncryption.Name = "ShowDESTransEncryption"
-        Me.ShowDESTransEncryption.Size = New System.Drawing.Size(222, 22)
-        Me.ShowDESTransEncryption.Text = "Show Dictionary Attack Sample"
+        Me.ShowSecurityToolStripMenuItem.Name = "ShowSecurityToolStripMenuItem"
+        Me.ShowSecurityToolStripMenuItem.Size = New System.Drawing.Size(222, 22)
+        Me.ShowSecurityToolStripMenuItem.Text = "Show Dictionary Attack Sample"
         '
         'ToolStripSeparator8
         '
@@ -512,17 +512,17 @@ Partial Public Class frmMain
         Me.SendInstructionsToBackToolStripMenuItem.Size = New System.Drawing.Size(222, 22)
         Me.SendInstructionsToBackToolStripMenuItem.Text = "Send Instructions to back"
         '
-        'DeToFront
+        'DecipherToBack
         '
-        Me.DeToFront.Name = "DeToFront"
-        Me.DeToFront.Size = New System.Drawing.Size(222, 22)
-        Me.DeToFront.Text = "Send Decipher to back"
+        Me.DecipherToBack.Name = "DecipherToBack"
+        Me.DecipherToBack.Size = New System.Drawing.Size(222, 22)
+        Me.DecipherToBack.Text = "Send Decipher to back"
         '
-        'BaEnToBack
+        'EncipherToBack
         '
-        Me.BaEnToBack.Name = "BaEnToBack"
-        Me.BaEnToBack.Size = New System.Drawing.Size(222, 22)
-        Me.BaEnToBack.Text = "Send Encipher to back"
+        Me.EncipherToBack.Name = "EncipherToBack"
+        Me.EncipherToBack.Size = New System.Drawing.Size(222, 22)
+        Me.EncipherToBack.Text = "Send Encipher to back"
         '
         'ToolStripSeparator3
         '

@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
 #Region "Hide Functions"
 
-    Private Sub ShowDESTransEncryption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowDESTransEncryption.Click
+    Private Sub ShowSecurityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowSecurityToolStripMenuItem.Click
         frmSecurity.Show()
     End Sub
 
@@ -26,7 +26,7 @@ Partial Public Class frmMain
     Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub DictAttackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DictAttackToolStripMenuItem.Click
+    Private Sub ProtectCodeMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectCodeMasterToolStripMenuItem.Click
         frmSecurity.ShowDialog()
     End Sub
 

@@ -255,9 +255,9 @@ Partial Public Class frmMain
                                                          Handles AnagramCountToolStripMenuItem.MouseHover
         lblInformationStrip.Text = "This button when clicked; counts the characters in the ciphertext and writes it to a text file and then displays it"
     End Sub
-    Private Sub DictAttackToolStripMenuItem_MouseHover(ByVal sender As System.Object, _
+    Private Sub ProtectCodeMasterToolStripMenuItem_MouseHover(ByVal sender As System.Object, _
                                                        ByVal e As System.EventArgs) _
-                                                       Handles DictAttackToolStripMenuItem.MouseHover
+                                                       Handles ProtectCodeMasterToolStripMenuItem.MouseHover
         lblInformationStrip.Text = "You can protect Code Master 2 with a password here"
     End Sub
     Private Sub OptionsToolStripMenuItem1_MouseHover(ByVal sender As System.Object, _

@@ -156,9 +156,9 @@ Public Class MainWindowTests
                    main.ShowKey2ToolStripMenuItem.PerformClick()
                    Assert.True(main.txtKey1.Visible And main.txtKey2.Visible)
 
-                   main.DeToFront.PerformClick()
+                   main.DecipherToBack.PerformClick()
                    Assert.Equal(main.Frame1.Controls.Count - 1, main.Frame1.Controls.GetChildIndex(main.btnDecipher))
-                   main.BaEnToBack.PerformClick()
+                   main.EncipherToBack.PerformClick()
                    Assert.Equal(main.Frame1.Controls.Count - 1, main.Frame1.Controls.GetChildIndex(main.btnEncipher))
                    main.SendInstructionsToBackToolStripMenuItem.PerformClick()
                    Assert.Equal(main.Frame1.Controls.Count - 1, main.Frame1.Controls.GetChildIndex(main.Label3))
@@ -167,7 +167,7 @@ Public Class MainWindowTests
                    main.txtKey2.Text = "second key"
                    Assert.Equal({"first key"}, UI.Answering(Sub() main.readkey1.PerformClick()))
                    Assert.Equal({"second key"}, UI.Answering(Sub() main.readkey2.PerformClick()))
-                   main.ShowDESTransEncryption.PerformClick()
+                   main.ShowSecurityToolStripMenuItem.PerformClick()
                    Assert.True(App.Forms.frmSecurity.Visible)
                End Sub)
     End Sub
