@@ -15,15 +15,12 @@ Partial Public Class frmMain
     Private WithEvents Watcher As System.IO.FileSystemWatcher
 
     Public Function CountCharacters(ByVal text As String) As Integer
-        Dim charCount As Integer = text.Length
-        Return charCount
+        Return text.Length
     End Function
 
 
     Public Sub UpdateDispayCipherText()
-        Dim WordCount As Integer = CountWords(txtCipherText.Text)
-        Dim display As String = CStr(WordCount) & " words"
-        lblOutputWord.Text = display
+        lblOutputWord.Text = CountWords(txtCipherText.Text) & " words"
     End Sub
 
     Function CountWords(ByVal text As String) As Integer

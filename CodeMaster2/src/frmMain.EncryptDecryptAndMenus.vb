@@ -98,15 +98,7 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub UpdateDispayPlaintext()
-        Dim InputText As String
-        Dim NumberOfWords As Integer
-        Dim NumberOfWordsText As String
-
-        InputText = txtPlainText.Text
-        NumberOfWords = CountWords(InputText)
-        NumberOfWordsText = NumberOfWords & " words"
-
-        lblInputWord.Text = NumberOfWordsText
+        lblInputWord.Text = CountWords(txtPlainText.Text) & " words"
     End Sub
 
     Public Sub Decrypt()
@@ -289,9 +281,7 @@ Partial Public Class frmMain
 
     Private Sub txtPlainText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPlainText.TextChanged
         Try
-            Dim characterLenth As Integer
-            characterLenth = CountCharacters(txtPlainText.Text)
-            lblInputCount.Text = characterLenth & " characters"
+            lblInputCount.Text = CountCharacters(txtPlainText.Text) & " characters"
             UpdateDispayPlaintext()
             If frmOptions.chkDisableLog.Checked Then
             Else
@@ -307,9 +297,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtCipherText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCipherText.TextChanged
-        Dim characterLenth As Integer
-        characterLenth = CountCharacters(txtCipherText.Text)
-        lblOutputCount.Text = characterLenth & " characters"
+        lblOutputCount.Text = CountCharacters(txtCipherText.Text) & " characters"
         UpdateDispayCipherText()
         Try
             If frmOptions.chkDisableLog.Checked Then
